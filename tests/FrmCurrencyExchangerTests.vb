@@ -48,6 +48,15 @@ Public Class FrmCurrencyExchangerTests
         Assert.Null(Start("Aland,Crown,AAA,2", "Bland,Mark,BBB,5"))
     End Sub
 
+    ' Enters the amount and both choices, then clicks Convert; returns its message box's text, or Nothing.
+    Private Function ConvertWithTwoRates(amount As String, fromIndex As Integer, toIndex As Integer) As String
+        StartWithTwoRates()
+        Ctl(Of TextBox)("txtFrom").Text = amount
+        Ctl(Of ComboBox)("cboFrom").SelectedIndex = fromIndex
+        Ctl(Of ComboBox)("cboTo").SelectedIndex = toIndex
+        Return Run(AddressOf Ctl(Of Button)("btnConvert").PerformClick)
+    End Function
+
     <Fact>
     Public Sub StartFillsBothListsFromTheRatesFile()
         StartWithTwoRates()
@@ -76,11 +85,7 @@ Public Class FrmCurrencyExchangerTests
 
     <Fact>
     Public Sub ConvertGoesThroughBothRates()
-        StartWithTwoRates()
-        Ctl(Of TextBox)("txtFrom").Text = "10"
-        Ctl(Of ComboBox)("cboFrom").SelectedIndex = 0
-        Ctl(Of ComboBox)("cboTo").SelectedIndex = 1
-        Assert.Null(Run(AddressOf Ctl(Of Button)("btnConvert").PerformClick))
+        Assert.Null(ConvertWithTwoRates("10", 0, 1))
         Assert.Equal("25", Ctl(Of TextBox)("txtTo").Text)
     End Sub
 
@@ -90,11 +95,7 @@ Public Class FrmCurrencyExchangerTests
     <InlineData("10", -1, 1, "Please select a type of currency you are converting from.")>
     <InlineData("10", 0, -1, "Please select a type of currency you are converting to.")>
     Public Sub ConvertRefusesBadInputWithItsMessage(amount As String, fromIndex As Integer, toIndex As Integer, message As String)
-        StartWithTwoRates()
-        Ctl(Of TextBox)("txtFrom").Text = amount
-        Ctl(Of ComboBox)("cboFrom").SelectedIndex = fromIndex
-        Ctl(Of ComboBox)("cboTo").SelectedIndex = toIndex
-        Assert.Equal(message, Run(AddressOf Ctl(Of Button)("btnConvert").PerformClick))
+        Assert.Equal(message, ConvertWithTwoRates(amount, fromIndex, toIndex))
         Assert.Equal("", Ctl(Of TextBox)("txtTo").Text)
     End Sub
 
