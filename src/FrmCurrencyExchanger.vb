@@ -34,7 +34,8 @@ Public Class FrmCurrencyExchanger
             FileReader = New System.IO.StreamReader(System.IO.Directory.GetCurrentDirectory & "\CurrencyExchangeRates.txt")
         Catch
             MsgBox("Problem Reading file CurrencyExchangerates.txt; it should be in same place as the program executable.")
-            ' The lists stay empty when the file cannot be opened.
+            ' The lists stay empty when the file cannot be opened, and an empty Symbol lets Convert ask for a currency.
+            ReDim Symbol(-1)
             Exit Sub
         End Try
 

@@ -67,10 +67,12 @@ Public Class FrmCurrencyExchangerTests
     End Sub
 
     <Fact>
-    Public Sub StartWithoutRatesFileWarnsAndLeavesBothListsEmpty()
+    Public Sub StartWithoutRatesFileWarnsAndConvertFindsNoCurrency()
         Assert.Equal("Problem Reading file CurrencyExchangerates.txt; it should be in same place as the program executable.", Start())
         Assert.Empty(Ctl(Of ComboBox)("cboFrom").Items)
         Assert.Empty(Ctl(Of ComboBox)("cboTo").Items)
+        Ctl(Of TextBox)("txtFrom").Text = "10"
+        Assert.Equal("Please select a type of currency you are converting from.", Run(AddressOf Ctl(Of Button)("btnConvert").PerformClick))
     End Sub
 
     <Fact>
